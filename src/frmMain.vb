@@ -94,7 +94,6 @@ Public Class frmMain
                     ' the working directory.
                     If Not System.IO.Path.GetDirectoryName(openFileDialog1.FileName) = System.IO.Directory.GetCurrentDirectory Then
                         MessageBox.Show("The game and this application must be together in the same folder in order for it to work.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                        btnPlay.PerformClick()
                     Else
                         mugen = System.IO.Path.GetFileName(openFileDialog1.FileName.ToString())
                         My.Settings._exe = mugen

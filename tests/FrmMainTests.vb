@@ -129,7 +129,7 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
-    Public Sub BrowseElsewhereWarnsThenPlaysStoredGame()
+    Public Sub BrowseElsewhereWarnsAndKeepsStoredGame()
         Dim f = Start("a", "mugen.exe", "mugen.exe")
         Dim elsewhere As String = Path.Combine(folder, "other")
         Directory.CreateDirectory(elsewhere)
@@ -137,7 +137,8 @@ Public Class FrmMainTests
         Answer(Path.Combine(elsewhere, "kfm.exe"), "{ENTER}", "{ENTER}")
         f.btnBrowse.PerformClick()
         Assert.Equal("mugen.exe", settings._exe)
-        Assert.Equal(Batch("Disable P1 partner's AI (P3)", " -p1.ai 0 -p3.ai 0"), File.ReadAllText("ai_brinetix.bat"))
-        Assert.True(Minimized(f))
+        Assert.Equal("mugen.exe", f.lblpath.Text)
+        ' The warning launches nothing: the batch is not written.
+        Assert.Equal("", File.ReadAllText("ai_brinetix.bat"))
     End Sub
 End Class

@@ -98,6 +98,7 @@ Public Class frmMain
                         mugen = System.IO.Path.GetFileName(openFileDialog1.FileName.ToString())
                         My.Settings._exe = mugen
                     End If
+                    myStream.Close()
                 End If
             Catch Ex As Exception
                 MsgBox(Ex.Message)

@@ -109,7 +109,7 @@ Public Class frmMain
     Private Sub btnPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlay.Click
         ' The batch file is rewritten on every launch and started by bare name, so this file name
         ' must match the one passed to Process.Start below.
-        Dim g As String = System.IO.Directory.GetCurrentDirectory() + "/ai_brinetix.bat"
+        Dim batchPath As String = System.IO.Directory.GetCurrentDirectory() + "/ai_brinetix.bat"
         Select Case My.Settings._picked
             Case "a"    'just p1
                 ' The empty "" is the window title for start, so the quoted executable name is not
@@ -135,7 +135,7 @@ Public Class frmMain
                         "exit /b"
         End Select
         ' False overwrites the file instead of appending.
-        My.Computer.FileSystem.WriteAllText(g, ai, False)
+        My.Computer.FileSystem.WriteAllText(batchPath, ai, False)
         System.Diagnostics.Process.Start("ai_brinetix.bat")
         Me.WindowState = FormWindowState.Minimized
     End Sub

@@ -95,7 +95,7 @@ Public Class frmMain
                     If Not System.IO.Path.GetDirectoryName(openFileDialog1.FileName) = System.IO.Directory.GetCurrentDirectory Then
                         MessageBox.Show("The game and this application must be together in the same folder in order for it to work.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Else
-                        mugen = System.IO.Path.GetFileName(openFileDialog1.FileName.ToString())
+                        mugen = System.IO.Path.GetFileName(openFileDialog1.FileName)
                         My.Settings._exe = mugen
                     End If
                     myStream.Close()

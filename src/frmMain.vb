@@ -76,15 +76,12 @@ Public Class frmMain
     Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
         Dim myStream As System.IO.Stream = Nothing
         Dim openFileDialog1 As New OpenFileDialog()
-        Dim browse_path As String
 
         openFileDialog1.Title = "Browse Executable Mugen"
         openFileDialog1.Filter = "Mugen game (*.exe)|*.exe|All Files|*.*"
 
-        browse_path = System.IO.Directory.GetCurrentDirectory()
-
         openFileDialog1.RestoreDirectory = True
-        openFileDialog1.InitialDirectory = browse_path
+        openFileDialog1.InitialDirectory = System.IO.Directory.GetCurrentDirectory()
 
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Try
